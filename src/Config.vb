@@ -4,6 +4,7 @@ Public Class Config
     Private Const DefaultSeekStartup As Boolean = False
     Private Const DefaultSeekAuto As Boolean = False
     Private Const DefaultSeekInterval As Integer = 0
+    Private Const DefaultThumbnailSize As Integer = 100
     Public Const DefaultSysFolderSplitter As Integer = 200
     Public Const DefaultSysLogSplitter As Integer = 100
     Private Const DefaultSysWinHeight As Integer = 0
@@ -69,6 +70,7 @@ Public Class Config
 
             lstTopFolder = New List(Of String)
             lstExclusion = New List(Of String)
+            intThumbnailSize = DefaultThumbnailSize
             bolSeekStartup = DefaultSeekStartup
             bolSeekAuto = DefaultSeekAuto
             intSeekInterval = DefaultSeekInterval

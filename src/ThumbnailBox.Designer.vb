@@ -24,6 +24,8 @@ Partial Class ThumbnailBox
     Private Sub InitializeComponent()
         Me.lblName = New System.Windows.Forms.Label
         Me.lblSize = New System.Windows.Forms.Label
+        Me.picThumb = New System.Windows.Forms.PictureBox
+        CType(Me.picThumb, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'lblName
@@ -44,9 +46,28 @@ Partial Class ThumbnailBox
         Me.lblSize.Size = New System.Drawing.Size(26, 12)
         Me.lblSize.TabIndex = 2
         Me.lblSize.Text = "Size"
+        '
+        'picThumb
+        '
+        Me.picThumb.Location = New System.Drawing.Point(10, 44)
+        Me.picThumb.Name = "picThumb"
+        Me.picThumb.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.picThumb.TabIndex = 3
+        Me.picThumb.TabStop = False
+        '
+        'ThumbnailBox
+        '
+        Me.Controls.Add(Me.lblName)
+        Me.Controls.Add(Me.lblSize)
+        Me.Controls.Add(Me.picThumb)
+        Me.Name = "ThumbnailBox"
+        CType(Me.picThumb, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
     Friend WithEvents lblName As System.Windows.Forms.Label
     Friend WithEvents lblSize As System.Windows.Forms.Label
+    Friend WithEvents picThumb As System.Windows.Forms.PictureBox
 
 End Class

@@ -18,8 +18,7 @@ Public Class ThumbnailBox
     Dim intSizePic As Integer
 
     ''' <summary>
-    ''' These setters only store the value; nothing in this class copies it to the labels, which
-    ''' keep their designer text.
+    ''' These setters only store the value; View() copies it to the labels and the picture.
     ''' </summary>
     Public Property Path() As String
         Get
@@ -64,12 +63,32 @@ Public Class ThumbnailBox
 #End Region
 
 #Region "Method"
+    ''' <summary>
+    ''' Shows the name and size, and below them a picture SizePic pixels square: the file itself,
+    ''' scaled down, when it loads as an image, else its large icon.
+    ''' </summary>
     Public Function View()
         Try
+            Me.lblName.Text = strName
+            Me.lblSize.Text = Format(lngSize, "#,0")
+            Me.picThumb.Size = New Size(intSizePic, intSizePic)
+            Try
+                Using objImage As Image = Image.FromFile(strPath)
+                    Dim dblScale As Double = Math.Min(1, intSizePic / Math.Max(objImage.Width, objImage.Height))
+                    Me.picThumb.Image = New Bitmap(objImage, Math.Max(1, CInt(objImage.Width * dblScale)), Math.Max(1, CInt(objImage.Height * dblScale)))
+                End Using
+            Catch ex As Exception
+                Me.picThumb.Image = New IconExtractor().Extract(strPath, IconSize.Large).ToBitmap()
+            End Try
+            Me.Size = New Size(Math.Max(intSizePic, Math.Max(Me.lblName.Width, Me.lblSize.Width)) + 20, Me.picThumb.Bottom + 10)
             Return True
         Catch ex As Exception
             Return False
         End Try
     End Function
+
+    Private Sub ThumbnailBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click, lblName.Click, lblSize.Click, picThumb.Click
+        RaiseEvent ClickBox(Me, e)
+    End Sub
 #End Region
 End Class

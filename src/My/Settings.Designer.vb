@@ -141,7 +141,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
         Public Property sysLogSplitter() As Integer
             Get
                 Return CType(Me("sysLogSplitter"),Integer)
