@@ -84,11 +84,7 @@ Public Class MainTests
     <Fact>
     Public Sub CheckAndIndex_AreThereAtTheNextStart()
         Dim strTop As String = TestHelper.MakeTree("a.txt", "b.txt", "sub/c.txt")
-        My.MySettings.Default.TopFolder = strTop
-        My.MySettings.Default.FileExt = ".txt"
-        Dim frm As frmMain = TestHelper.ShowMain()
-        frm.mnuSeek.PerformClick()
-        TestHelper.WaitSeek(frm)
+        Dim frm As frmMain = TestHelper.SeekTree(strTop, ".txt")
         frm.lstFolder.SelectedItem = strTop
         frm.lvwFile.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "b.txt").Checked = True
         frm.Close()
@@ -153,11 +149,7 @@ Public Class MainTests
     <Fact>
     Public Sub SaveButtons_WriteTheLogAndTheIndex()
         Dim strTop As String = TestHelper.MakeTree("a.txt")
-        My.MySettings.Default.TopFolder = strTop
-        My.MySettings.Default.FileExt = ".txt"
-        Dim frm As frmMain = TestHelper.ShowMain()
-        frm.mnuSeek.PerformClick()
-        TestHelper.WaitSeek(frm)
+        Dim frm As frmMain = TestHelper.SeekTree(strTop, ".txt")
 
         Dim strLog As String = IO.Path.Combine(strTop, "log.txt")
         Assert.Equal({My.Resources.Msg.Msg0003}, TestHelper.Answer(Sub() frm.docLog.btnSave.PerformClick(), strLog))

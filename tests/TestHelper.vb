@@ -51,6 +51,29 @@ Friend Module TestHelper
         Return frm
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event as a user's action would, through its protected On... method.
+    ''' </summary>
+    Public Sub Raise(ByVal objControl As Control, ByVal strMethod As String, ByVal objArgs As EventArgs)
+        GetType(Control).GetMethod(strMethod, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {objArgs.GetType()}, Nothing).Invoke(objControl, {objArgs})
+    End Sub
+
+    ''' <summary>
+    ''' Shows the main window after a seek of strTop for the given extensions.
+    ''' </summary>
+    Public Function SeekTree(ByVal strTop As String, ByVal strExts As String) As frmMain
+        My.MySettings.Default.TopFolder = strTop
+        My.MySettings.Default.FileExt = strExts
+        Dim frm As frmMain = ShowMain()
+        frm.mnuSeek.PerformClick()
+        WaitSeek(frm)
+        Return frm
+    End Function
+
+    Public Function ListedNames(ByVal frm As frmMain) As String()
+        Return frm.lvwFile.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).OrderBy(Function(s) s).ToArray()
+    End Function
+
     Public Sub WaitSeek(ByVal frm As frmMain)
         Dim datLimit As Date = Now.AddSeconds(30)
         Do While frm.bgwSeek.IsBusy AndAlso Now < datLimit
