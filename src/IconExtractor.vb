@@ -20,6 +20,7 @@ Public Class IconExtractor
     Private Declare Ansi Function SHGetFileInfo Lib "shell32" Alias "SHGetFileInfoA" (ByVal pszPath As String, _
         ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, _
         ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As Integer
+    Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
 
     '
     '' Declaration of the SHFILEINFO data structure.
@@ -52,10 +53,13 @@ Public Class IconExtractor
         Dim cbFileInfo As UInt32 = CUInt(Marshal.SizeOf(sfi))
 
         ' The return value is not checked; when nothing is found, hIcon keeps its initial
-        ' IntPtr.Zero.
+        ' IntPtr.Zero and the application icon stands in.
         SHGetFileInfo(File, 0, sfi, CInt(cbFileInfo), flags)
+        If sfi.hIcon = IntPtr.Zero Then Return SystemIcons.Application
 
-        Return Drawing.Icon.FromHandle(sfi.hIcon)
+        ' The icon is copied so that the shell's handle can be destroyed.
+        Extract = CType(Drawing.Icon.FromHandle(sfi.hIcon).Clone(), Icon)
+        DestroyIcon(sfi.hIcon)
     End Function
 
     Public Function Extract(ByVal File As String) As Icon

@@ -1,7 +1,9 @@
 /* Stand-in for Windows' shell32 SHGetFileInfoA, which IconExtractor calls: not the shell's real
    icons. With SHGFI_ICON it hands back a blank icon (a libgdiplus bitmap, which Mono's
-   Icon.FromHandle takes) of 16 pixels with SHGFI_SMALLICON, else 32. */
+   Icon.FromHandle takes) of 16 pixels with SHGFI_SMALLICON, else 32. Like the shell, it gives 0
+   and no icon for a path that does not exist. */
 #include <stddef.h>
+#include <unistd.h>
 
 #define SHGFI_ICON 0x100
 #define SHGFI_SMALLICON 0x1
@@ -21,7 +23,7 @@ long SHGetFileInfoA(const char *pszPath, int dwFileAttributes, SHFILEINFO *psfi,
 {
     int intSize = (uFlags & SHGFI_SMALLICON) ? 16 : 32;
     void *bitmap = NULL;
-    if (psfi == NULL || !(uFlags & SHGFI_ICON)) return 0;
+    if (psfi == NULL || !(uFlags & SHGFI_ICON) || pszPath == NULL || access(pszPath, F_OK) != 0) return 0;
     if (GdipCreateBitmapFromScan0(intSize, intSize, 0, PixelFormat32bppARGB, NULL, &bitmap) != 0) return 0;
     psfi->hIcon = bitmap;
     return 1;

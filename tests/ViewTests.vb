@@ -42,26 +42,29 @@ Public Class ViewTests
 
     <Fact>
     Public Sub Thumbnails_ShowEachListedFileAndTellTheClick()
-        Dim strTop As String = TestHelper.MakeTree("a.txt")
+        Dim strTop As String = TestHelper.MakeTree("a.txt", "gone.txt")
         Using objImage As New Bitmap(300, 150)
             objImage.Save(IO.Path.Combine(strTop, "b.png"), Imaging.ImageFormat.Png)
         End Using
         Dim frm As frmMain = TestHelper.SeekTree(strTop, ".png|.txt")
+        IO.File.Delete(IO.Path.Combine(strTop, "gone.txt"))
 
         frm.mnuThumbnail.PerformClick()
         Assert.False(frm.lvwFile.Visible)
         Dim objBoxes() As ThumbnailBox = frm.flpThumbnail.Controls.OfType(Of ThumbnailBox).OrderBy(Function(b) b.FileName).ToArray()
-        Assert.Equal({"a.txt", "b.png"}, objBoxes.Select(Function(b) b.lblName.Text))
+        Assert.Equal({"a.txt", "b.png", "gone.txt"}, objBoxes.Select(Function(b) b.lblName.Text))
         Assert.Same(objBoxes(0), objBoxes(0).lblName.Parent)
         Assert.Equal(Format(New IO.FileInfo(IO.Path.Combine(strTop, "b.png")).Length, "#,0"), objBoxes(1).lblSize.Text)
         Assert.Equal(New Size(32, 32), objBoxes(0).picThumb.Image.Size)
         Assert.Equal(New Size(100, 50), objBoxes(1).picThumb.Image.Size)
+        ' A file gone since the seek still gets an icon.
+        Assert.NotNull(objBoxes(2).picThumb.Image)
 
         TestHelper.Raise(objBoxes(1).lblSize, "OnClick", EventArgs.Empty)
         Assert.Equal(IO.Path.Combine(strTop, "b.png"), frm.lblPath.Text)
 
         frm.cmbExt.SelectedItem = ".txt"
-        Assert.Equal({"a.txt"}, frm.flpThumbnail.Controls.OfType(Of ThumbnailBox).Select(Function(b) b.FileName))
+        Assert.Equal({"a.txt", "gone.txt"}, frm.flpThumbnail.Controls.OfType(Of ThumbnailBox).Select(Function(b) b.FileName).OrderBy(Function(s) s))
         frm.mnuList.PerformClick()
         Assert.True(frm.lvwFile.Visible)
         Assert.False(frm.flpThumbnail.Visible)
