@@ -135,6 +135,7 @@ Public Class XmlFileData
                                               .Checked = CBool(u.Element(nspApp + elmChecked))})
 
             Me.dicFiles.Clear()
+            Me.dicCheckedList.Clear()
             ' One group per distinct folder, in first-seen order, so dicFiles.Add below never sees
             ' a duplicate key.
             Dim grpFiles = elements.GroupBy(Function(g) g.Folder, Function(gro) gro.Folder, Function(Folder, en) New With {.Folder = Folder, .Any = en.Any})
@@ -160,9 +161,8 @@ Public Class XmlFileData
 
                         ' チェックあり
                         If newDatFile.Checked = True Then
-                            ' Add throws if this key is already present, whether from a repeated
-                            ' file or from an earlier load, since the list is not cleared here;
-                            ' the load then returns False.
+                            ' Add throws if this key is already present from a repeated file; the
+                            ' load then returns False.
                             Me.dicCheckedList.Add(newDatFile.Folder & "\" & newDatFile.Name, Nothing)
                         End If
 

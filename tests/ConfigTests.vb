@@ -74,6 +74,9 @@ Public Class ConfigTests
         Assert.Equal(3000000000L, datFile.Size)
         Assert.True(datFile.Checked)
         Assert.True(objLoaded.dicCheckedList.ContainsKey("/f\n"))
+        ' A second load replaces what the first loaded.
+        Assert.True(objLoaded.LoadFilesInfo(lstFolders))
+        Assert.Single(objLoaded.dicCheckedList)
 
         Dim objForeign As New XmlFileData With {.strXmlPath = IO.Path.Combine(strTop, "x.txt")}
         IO.File.WriteAllText(objForeign.strXmlPath, "<Files xmlns=""http://other"" />")
