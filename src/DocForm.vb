@@ -120,12 +120,12 @@ Public Class DocForm
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        ' Exceptions thrown by ClickSave handlers are caught here and dropped.
         Try
             Me.txtDummy.Focus()
             RaiseEvent ClickSave(sender, e)
         Catch ex As Exception
-
+            My.Application.Log.WriteException(ex)
+            MsgBox(My.Resources.Msg.Err9999 & vbCrLf & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly)
         End Try
     End Sub
 
