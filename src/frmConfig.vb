@@ -146,34 +146,34 @@ Public Class frmConfig
 
     Private Sub txtExtList_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtExtList.LostFocus
         Try
-            Dim lstRegion As New List(Of String)
+            Dim lstExt As New List(Of String)
 
             Dim strLine As String
-            Dim strFiles() As String
-            Dim strFile As String
+            Dim strExts() As String
+            Dim strExt As String
             Dim strTrimmed As String
 
             ' Extensions are split on single spaces only, then trimmed, given a leading dot,
             ' de-duplicated and sorted. For example, "txt .log" and "txt" on the next line become
             ' ".log" and ".txt". Contains is case-sensitive, so ".TXT" and ".txt" are both kept.
             For Each strLine In Me.txtExtList.Lines
-                strFiles = Split(strLine, Space$(1))
-                For Each strFile In strFiles
-                    strTrimmed = strFile.Trim()
+                strExts = Split(strLine, Space$(1))
+                For Each strExt In strExts
+                    strTrimmed = strExt.Trim()
                     If strTrimmed <> "" Then
                         If Not strTrimmed.StartsWith(".") Then
                             strTrimmed = "." & strTrimmed
                         End If
-                        If Not lstRegion.Contains(strTrimmed) Then
-                            lstRegion.Add(strTrimmed)
+                        If Not lstExt.Contains(strTrimmed) Then
+                            lstExt.Add(strTrimmed)
                         End If
                     End If
                 Next
             Next
 
-            lstRegion.Sort()
+            lstExt.Sort()
 
-            Me.txtExtList.Lines = lstRegion.ToArray()
+            Me.txtExtList.Lines = lstExt.ToArray()
 
         Catch objException As Exception
             My.Application.Log.WriteException(objException)
@@ -304,7 +304,6 @@ Public Class frmConfig
             Dim lst As ListBox = CType(sender, ListBox)
             Dim strFolders() As String
             strFolders = CType(e.Data.GetData(DataFormats.FileDrop), String())
-            Dim bolValue As Boolean = False
             For Each strFolder As String In strFolders
                 If System.IO.Directory.Exists(strFolder) Then
                     lst.Items.Add(strFolder)
