@@ -15,7 +15,7 @@ Public Class IconExtractor
     Const SHGFI_LARGEICON As Integer = &H0
 
     '
-    '** Declaration of the SHGetFileInfo function.
+    ' Declaration of the SHGetFileInfo function.
     '
     Private Declare Ansi Function SHGetFileInfo Lib "shell32" Alias "SHGetFileInfoA" (ByVal pszPath As String, _
         ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, _
@@ -23,7 +23,7 @@ Public Class IconExtractor
     Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
 
     '
-    '' Declaration of the SHFILEINFO data structure.
+    ' Declaration of the SHFILEINFO data structure.
     '
     Private Structure SHFILEINFO
         Dim hIcon As IntPtr              ' : icon 
@@ -50,11 +50,9 @@ Public Class IconExtractor
                 flags = SHGFI_SMALLICON Or SHGFI_ICON
         End Select
 
-        Dim cbFileInfo As UInt32 = CUInt(Marshal.SizeOf(sfi))
-
         ' The return value is not checked; when nothing is found, hIcon keeps its initial
         ' IntPtr.Zero and the application icon stands in.
-        SHGetFileInfo(File, 0, sfi, CInt(cbFileInfo), flags)
+        SHGetFileInfo(File, 0, sfi, Marshal.SizeOf(sfi), flags)
         If sfi.hIcon = IntPtr.Zero Then Return SystemIcons.Application
 
         ' The icon is copied so that the shell's handle can be destroyed.
