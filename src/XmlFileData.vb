@@ -8,7 +8,7 @@ End Enum
 Public Class XmlFileData
     Private nspApp As XNamespace
     Private Const elmFiles As String = "Files"
-    Private Const atbData As String = "u"    'XMLNS
+    Private Const atbPrefix As String = "u"    'XMLNS
     Private Const elmFile As String = "File"
     Private Const atbFolder As String = "Folder"
     Private Const atbName As String = "Name"
@@ -64,10 +64,10 @@ Public Class XmlFileData
         Try
 
             ' チェックの有無を設定
-            For Each datFolders As FileData() In dicFolders.Values
+            For Each datFiles As FileData() In dicFolders.Values
                 ' Checked on every passed file is recomputed from dicCheckedList, clearing marks
                 ' not in that list.
-                For Each datFile As FileData In datFolders
+                For Each datFile As FileData In datFiles
                     datFile.Checked = False
                     ' The key is Folder & "\" & Name, the same form LoadFilesInfo adds, so both
                     ' must keep it.
@@ -78,7 +78,7 @@ Public Class XmlFileData
             Next
 
             Dim elmRoot As New XElement(nspApp + elmFiles, _
-                                        New XAttribute(XNamespace.Xmlns + atbData, nspApp), _
+                                        New XAttribute(XNamespace.Xmlns + atbPrefix, nspApp), _
                                         dicFolders.Values.SelectMany(Function(datFiles) datFiles) _
                                             .Select(Function(u) New XElement(nspApp + elmFile, _
                                                                              New XAttribute(atbFolder, u.Folder), _
@@ -91,13 +91,11 @@ Public Class XmlFileData
                                                    ) _
                                         )
 
-            Dim xmlFile As New XElement(elmRoot)
-
             ' Nothing also equals "" here, so both save to strXmlPath.
             If strSavePath = "" Then
-                xmlFile.Save(Me.strXmlPath)
+                elmRoot.Save(Me.strXmlPath)
             Else
-                xmlFile.Save(strSavePath)
+                elmRoot.Save(strSavePath)
             End If
 
             Return True
