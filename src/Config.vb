@@ -212,7 +212,7 @@ Public Class Config
                 ' The separator goes in only once strData holds text, so leading empty items
                 ' vanish: {"", "a", "", "b"} gives "a||b". Items must not contain "|", or
                 ' ReadConfig splits them back into two entries.
-                If strData <> "" Then strData &= Tansaku.Config.ListSeparator
+                If strData <> "" Then strData &= ListSeparator
                 strData &= item
             Next
             Return True
