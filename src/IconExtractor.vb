@@ -56,7 +56,9 @@ Public Class IconExtractor
         If sfi.hIcon = IntPtr.Zero Then Return SystemIcons.Application
 
         ' The icon is copied so that the shell's handle can be destroyed.
-        Extract = CType(Drawing.Icon.FromHandle(sfi.hIcon).Clone(), Icon)
+        Using objIcon As Icon = Drawing.Icon.FromHandle(sfi.hIcon)
+            Extract = CType(objIcon.Clone(), Icon)
+        End Using
         DestroyIcon(sfi.hIcon)
     End Function
 
